@@ -1001,7 +1001,7 @@ Partial Class FrmMK2413_問合せ
         DataGridViewCellStyle3.NullValue = "0"
         Me.Tenpo.DefaultCellStyle = DataGridViewCellStyle3
         Me.Tenpo.HeaderText = "店舗"
-        Me.Tenpo.Name = "Tenpo"
+        Me.Tenpo.Name = "TENPO"
         Me.Tenpo.ReadOnly = True
         Me.Tenpo.Width = 41
         '

@@ -364,8 +364,8 @@ NextStep:
 
         intCnt = 4
         ' Grid headers come from entry 4 of gudt帳票ヘッダー項目Data, while the CSV title row uses entry
-        ' 1. Changing a heading may need both entries. Columns("TENPO") finds the column named
-        ' Tenpo because lookup by column name ignores case.
+        ' 1. Changing a heading may need both entries. The column Tenpo is named "TENPO", because
+        ' Mono's lookup by column name does not ignore case.
         dgvMK2413.Columns("TENPO").HeaderText = gudt帳票ヘッダー項目Data(intCnt).mstrHeaderNm1
         dgvMK2413.Columns("TNAME").HeaderText = gudt帳票ヘッダー項目Data(intCnt).mstrHeaderNm2
         dgvMK2413.Columns("SYOHN").HeaderText = gudt帳票ヘッダー項目Data(intCnt).mstrHeaderNm3
