@@ -109,11 +109,9 @@ Namespace Frmプリント範囲
                     End If
                     If .mintIndex > 0 Then
                         Dim lblL As Label = IIf(j = 1, lbl店舗, IIf(j = 2, lbl日付, New Label))
-                        Dim lblKara As Label = Nothing
                         lblL.Text = .mstrName
                         If .mintToTxtFlag = 1 Then
-                            lblKara = New Label With {.Text = "～"}
-                            Call sub項目配置(.mintIndex * 34 + 76, lblL, mtxtF(j), mlblF(j), lblKara, mtxtT(j), mlblT(j))
+                            Call sub項目配置(.mintIndex * 34 + 76, lblL, mtxtF(j), mlblF(j), New Label With {.Text = "～"}, mtxtT(j), mlblT(j))
                         Else
                             Call sub項目配置(.mintIndex * 34 + 76, lblL, mtxtF(j), mlblF(j))
                         End If
