@@ -46,10 +46,10 @@ Public Class mFrmRptPrint
             Case 2
                 mdocPrint.PrintController = New Printing.StandardPrintController
                 mdocPrint.Print()
-                Me.Close()
+                Me.DialogResult = DialogResult.OK
             Case 3
                 Call subPDF出力()
-                Me.Close()
+                Me.DialogResult = DialogResult.OK
         End Select
     End Sub
 

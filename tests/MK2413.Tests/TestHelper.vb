@@ -37,6 +37,27 @@ Public Module TestHelper
         mtim操作.Start()
     End Sub
 
+    'キーを押し、キーの処理が T のフォームを開いたまま戻らないときはそれを閉じて True を返す
+    Public Function fncキー残り(Of T As Form)(ByVal frm As Form, ByVal key As Keys) As Boolean
+        Dim bln残り As Boolean = False
+        Dim kvp As New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(
+            Function(f) TypeOf f Is T,
+            Sub(f)
+                '閉じる途中で見えていただけのときは数えない
+                If f.Visible Then
+                    bln残り = True
+                    f.DialogResult = DialogResult.Cancel
+                End If
+            End Sub)
+
+        mque操作.Enqueue(kvp)
+        mtim操作.Start()
+        subキー(frm, key)
+        '予約が残っていれば取り消す
+        mque操作 = New Queue(Of KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form)))(mque操作.Where(Function(q) Not q.Equals(kvp)))
+        Return bln残り
+    End Function
+
     '保存ダイアログにファイル名を入力して保存（Nothing は中止）
     Public Sub subダイアログ(ByVal strFile As String)
         mque操作.Enqueue(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(

@@ -42,9 +42,11 @@ Public Class Test印刷
         Dim strDir As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Dim dtmStart As Date = Now
         Dim strFile() As String = {}
+        Dim bln残り As Boolean
 
         sub開始()
-        sub実行(Sub(f) subキー(f, Keys.F6))
+        sub実行(Sub(f) bln残り = fncキー残り(Of mFrmRptPrint)(f, Keys.F6))
+        Assert.False(bln残り, "印刷後も帳票フォームが開いている")
         'プリンター（cups-pdf）が ~/PDF に書くまで待つ
         Do While strFile.Length = 0 And Now < dtmStart.AddSeconds(60)
             Threading.Thread.Sleep(500)
@@ -60,16 +62,18 @@ Public Class Test印刷
     Public Sub F7は選んだファイルにPDFを書き中止は書かない()
         Dim strFile As String = IO.Path.Combine(fncフォルダ(), "在庫")
         Dim strMsg(1) As String
+        Dim bln残り As Boolean
 
         sub開始()
         sub実行(Sub(f)
                   subダイアログ(strFile)
-                  subキー(f, Keys.F7)
+                  bln残り = fncキー残り(Of mFrmRptPrint)(f, Keys.F7)
                   strMsg(0) = f.CntFP.mcntFPstrMsg
                   subダイアログ(Nothing)
                   subキー(f, Keys.F7)
                   strMsg(1) = f.CntFP.mcntFPstrMsg
               End Sub)
+        Assert.False(bln残り, "ＰＤＦ出力後も帳票フォームが開いている")
         Assert.Equal(2, fncPDFページ数(strFile & ".PDF"))
         Assert.Equal(1, IO.Directory.GetFiles(IO.Path.GetDirectoryName(strFile)).Length)
         Assert.Equal({"ＰＤＦデータ書出し中", "ファイル書出し中止"}, strMsg)
