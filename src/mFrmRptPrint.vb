@@ -46,11 +46,14 @@ Public Class mFrmRptPrint
             Case 2
                 mdocPrint.PrintController = New Printing.StandardPrintController
                 mdocPrint.Print()
-                Me.DialogResult = DialogResult.OK
             Case 3
                 Call subPDF出力()
-                Me.DialogResult = DialogResult.OK
         End Select
+    End Sub
+
+    '即印字、ＰＤＦは出力済み：表示されたら終える（Load で終えると Mono では問合せがキーを受けなくなる）
+    Private Sub mFrmRptPrint_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+        If gintPrintType <> 1 Then Me.DialogResult = DialogResult.OK
     End Sub
 
     '全ページ数
