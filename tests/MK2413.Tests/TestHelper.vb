@@ -40,14 +40,17 @@ Public Module TestHelper
     'キーを押し、キーの処理が T のフォームを開いたまま戻らないときはそれを閉じて True を返す
     Public Function fncキー残り(Of T As Form)(ByVal frm As Form, ByVal key As Keys) As Boolean
         Dim bln残り As Boolean = False
+        Dim dtm表示 As Date = Nothing
         Dim kvp As New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(
-            Function(f) TypeOf f Is T,
+            Function(f)
+                If Not TypeOf f Is T Then Return False
+                '表示から２秒たっても最前面のときだけ数える（閉じる途中で見えていただけのときは数えない）
+                If dtm表示 = Nothing Then dtm表示 = Now
+                Return Now >= dtm表示.AddSeconds(2)
+            End Function,
             Sub(f)
-                '閉じる途中で見えていただけのときは数えない
-                If f.Visible Then
-                    bln残り = True
-                    f.DialogResult = DialogResult.Cancel
-                End If
+                bln残り = True
+                f.DialogResult = DialogResult.Cancel
             End Sub)
 
         mque操作.Enqueue(kvp)

@@ -38,24 +38,40 @@ Public Class Test印刷
     End Sub
 
     <Fact>
-    Public Sub F6は既定のプリンターに印刷する()
+    Public Sub F6は既定のプリンターに印刷し続けて押してもキーを受ける()
         Dim strDir As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Dim dtmStart As Date = Now
         Dim strFile() As String = {}
+        Dim intPage As Integer
         Dim bln残り As Boolean
+        Dim blnFocus As Boolean = True
 
         sub開始()
-        sub実行(Sub(f) bln残り = fncキー残り(Of mFrmRptPrint)(f, Keys.F6))
+        sub実行(Sub(f)
+                  For i = 1 To 5
+                      bln残り = bln残り Or fncキー残り(Of mFrmRptPrint)(f, Keys.F6)
+                      If i = 1 Then
+                          'プリンター（cups-pdf）が ~/PDF に書くまで待つ（続く印刷は同じファイルに上書きする）
+                          Do While strFile.Length = 0 And Now < dtmStart.AddSeconds(60)
+                              Threading.Thread.Sleep(500)
+                              If IO.Directory.Exists(strDir) Then
+                                  strFile = IO.Directory.GetFiles(strDir, "*.pdf").Where(Function(s) IO.File.GetLastWriteTime(s) >= dtmStart.AddSeconds(-1)).ToArray
+                              End If
+                          Loop
+                          Threading.Thread.Sleep(1000)
+                          If strFile.Length = 1 Then intPage = fncPDFページ数(strFile(0))
+                      End If
+                      '帳票フォームが終わった後も問合せにキーボードのフォーカスがある（ウィンドウマネージャーのある画面で）
+                      For j = 1 To 10
+                          Application.DoEvents()
+                          Threading.Thread.Sleep(100)
+                      Next j
+                      blnFocus = blnFocus And f.ContainsFocus
+                  Next i
+              End Sub)
         Assert.False(bln残り, "印刷後も帳票フォームが開いている")
-        'プリンター（cups-pdf）が ~/PDF に書くまで待つ
-        Do While strFile.Length = 0 And Now < dtmStart.AddSeconds(60)
-            Threading.Thread.Sleep(500)
-            If IO.Directory.Exists(strDir) Then
-                strFile = IO.Directory.GetFiles(strDir, "*.pdf").Where(Function(s) IO.File.GetLastWriteTime(s) >= dtmStart.AddSeconds(-1)).ToArray
-            End If
-        Loop
-        Threading.Thread.Sleep(1000)
-        Assert.Equal(2, fncPDFページ数(strFile.Single))
+        Assert.True(blnFocus, "印刷後に問合せがキーを受けない")
+        Assert.Equal(2, intPage)
     End Sub
 
     <Fact>
