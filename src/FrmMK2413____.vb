@@ -447,11 +447,13 @@ NextStep:
                 ' print form which key started it: display, instant print or PDF.
                 gintPrintType = 1
                 pFrm.ShowDialog()
+                pFrm.Dispose()
                 pFrm = Nothing
 
             Case C_F即印刷  '即印字
                 gintPrintType = 2
                 pFrm.ShowDialog()
+                pFrm.Dispose()
                 pFrm = Nothing
 
             Case C_FＰＤＦ  'PDF作成処理
@@ -462,6 +464,7 @@ NextStep:
                 If intPDFRet = 0 Then
                     gintPrintType = 3
                     pFrm.ShowDialog()
+                    pFrm.Dispose()
                     pFrm = Nothing
                 End If
 

@@ -19,6 +19,7 @@ Public Class Test印刷
     <Fact>
     Public Sub F5は一覧を画面に表示し入りきらない行は次のページへ()
         Dim intPage(1) As Integer
+        Dim frm帳票 As mFrmRptPrint = Nothing
         Dim i As Integer
 
         For i = 0 To 1
@@ -28,6 +29,7 @@ Public Class Test印刷
             gFrmプリント範囲.txt店舗To.Text = gFrmプリント範囲.txt店舗From.Text
             sub実行(Sub(f)
                       sub予約(Of mFrmRptPrint)(Sub(p)
+                                                   frm帳票 = p
                                                    intPage(i) = fnc表示ページ数(p)
                                                    p.Close()
                                                End Sub)
@@ -35,6 +37,8 @@ Public Class Test印刷
                   End Sub)
         Next i
         Assert.Equal({2, 1}, intPage)
+        '閉じた帳票フォームは破棄する
+        Assert.True(frm帳票.IsDisposed)
     End Sub
 
     <Fact>
