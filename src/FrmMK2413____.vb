@@ -917,8 +917,8 @@ NextStep:
 
             Case 1
                 With gobjCommDB
-                    ' 書出し中止メッセージ（MSGNO=22)を表示
-                    If .FncGET_MSG(22, 22) = True Then
+                    ' ＰＤＦファイル書出し中止メッセージ（MSGNO=24)を表示
+                    If .FncGET_MSG(24, 24) = True Then
                         CntFP.mcntFPstrMsg = .mstrMsg_1
                     End If
                     Call CntFP.cntsubFP_Disp(5)

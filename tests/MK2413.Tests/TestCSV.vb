@@ -81,7 +81,7 @@ Public Class TestCSV
 
         sub開始()
         Assert.Null(fncCSV("1", "", "", "/proc/MK2413", strMsg))
-        Assert.Equal("ファイル書出し中止", strMsg)
+        Assert.Equal("ＣＳＶファイル書込みエラー", strMsg)
     End Sub
 
 End Class

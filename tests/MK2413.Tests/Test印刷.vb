@@ -96,7 +96,7 @@ Public Class Test印刷
         Assert.False(bln残り, "ＰＤＦ出力後も帳票フォームが開いている")
         Assert.Equal(2, fncPDFページ数(strFile & ".PDF"))
         Assert.Equal(1, IO.Directory.GetFiles(IO.Path.GetDirectoryName(strFile)).Length)
-        Assert.Equal({"ＰＤＦデータ書出し中", "ファイル書出し中止"}, strMsg)
+        Assert.Equal({"ＰＤＦデータ書出し中", "ＰＤＦファイル書出し中止"}, strMsg)
     End Sub
 
 End Class
