@@ -31,7 +31,7 @@ Public Class FrmMK2413_問合せ
     Private Const C_P商品売上 As Integer = 1
 
 
-    Private Sub FrmMT2412_カレンダー_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub FrmMK2413_問合せ_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
 
     End Sub
 
@@ -280,7 +280,7 @@ NextStep:
 
     End Sub
 
-    Private Sub FrmMT2412_カレンダー_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+    Private Sub FrmMK2413_問合せ_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
 
         Dim i As Integer
 
@@ -415,7 +415,7 @@ NextStep:
     '=========================================================================================
     ' 処理説明：ファンクションキー押下時の処理
     '=========================================================================================
-    Private Sub FrmMT2412_カレンダー_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub FrmMK2413_問合せ_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles MyBase.KeyDown
 
         If e.KeyCode >= Keys.F1 And e.KeyCode <= Keys.F12 Then
             ' Keys.F1 is 112, so subtracting 111 maps F1 to 1 and F12 to 12, the same numbers as
