@@ -506,7 +506,6 @@ NextStep:
     '=========================================================================================
     Private Sub subＣＳＶ書出処理()
 
-        Dim strFilePath As String
         Dim intRtn As Integer
 
         'ステータス表示
@@ -542,15 +541,12 @@ NextStep:
 
         gobjCommDB.pfcCSV_Write_Main()
 
-        strFilePath = gobjCommDB.mstrCSV_Write_File_Name
         intRtn = gobjCommDB.mintCSV_Write_Status
         ' Status from the save dialog: 0 means a file was chosen, 1 means cancelled, 2 means a
         ' write error, and anything else means a dialog error.
         Select Case intRtn
             Case 0
                 'パスが存在した場合
-                Dim intLoopCnt As Integer
-                Dim intFileNO As Integer
 
                 ' 書き込みファイルオープン
                 If (fncCSV_Write_Head() = True) Then
@@ -641,7 +637,6 @@ NextStep:
     '=========================================================================================
     Private Function fncCSV_Write_Title() As Boolean
         Dim strWrite_Title As String   'CSVファイルへの書き込みデータ
-        Dim i As Integer
         Dim intCnt As Integer
         strWrite_Title = ""
 
@@ -709,22 +704,12 @@ NextStep:
     Private Function fncCSV_Write_Item() As Boolean        'ＣＳＶデータ書き込み
         Dim drwGamen As DataRow
         Dim lngCnt_Rec As Integer           '処理中レコード数			
-        Dim lngIdx As Integer
         Dim lngROW As Integer
-        Dim pfrm As Frmプリント範囲.mFrmプリント範囲
 
         Dim strWrite_Item As String           'ファイルへのデータ
 
-        Dim lngDKIN As Long
-        Dim lngUKIN As Long
-        Dim lngKOSU As Long
-        Dim lngTKOSU As Long
-        Dim lngHKOSU As Long
-
         lngCnt_Rec = gdtbMain.Rows.Count()
 
-        lngIdx = 0
-        pfrm = gFrmプリント範囲
         ' The maximum is the last row index, so 100 rows give a maximum of 99. With zero rows it
         ' is -1 and the loop below writes nothing.
         CntFP.mcntFPintPbar(0) = lngCnt_Rec - 1     '全レコード数セット
@@ -778,8 +763,6 @@ NextStep:
                 Exit For
             End If
         Next
-
-        pfrm = Nothing
 
     End Function
     Private Function FncRANK_Nmae(ByVal intType As Integer, ByVal intRanku As Integer) As String
@@ -880,7 +863,6 @@ NextStep:
     '=========================================================================================
     Private Function subPDFFile_Out() As Integer
 
-        Dim strFilePath As String
         Dim intRtn As Integer
 
         'ヘッダータイトル
@@ -898,14 +880,11 @@ NextStep:
 
         gobjCommDB.pfcCSV_Write_Main()
 
-        strFilePath = gobjCommDB.mstrCSV_Write_File_Name
         intRtn = gobjCommDB.mintCSV_Write_Status
 
         Select Case intRtn
             Case 0
                 'パスが存在した場合
-                Dim intLoopCnt As Integer
-                Dim intFileNO As Integer
 
                 'ステータス表示
                 With gobjCommDB
