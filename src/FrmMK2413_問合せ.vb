@@ -827,7 +827,7 @@ NextStep:
             .mudtSYOHN(0).mlngCD = lngJAN
             If .fnc商品_get() = True Then
 
-                strWrite_Item = strWrite_Item & Format(CType(.mudtSYOHN(0).mintMAKER, Integer), "#0") & ","     'メーカー
+                strWrite_Item = strWrite_Item & Format(.mudtSYOHN(0).mintMAKER, "#0") & ","     'メーカー
                 strWrite_Item = strWrite_Item & FncMAKER_GET() & ","      'メーカー名称
                 strWrite_Item = strWrite_Item & FncHINBAN_GET() & ","      '品番
 
@@ -836,14 +836,14 @@ NextStep:
                     ' The colour number is written only when gintColor_Select is 0; otherwise the
                     ' field is left empty. The colour name is written either way. Sizes follow the
                     ' same rule.
-                    strWrite_Item = strWrite_Item & Format(CType(.mudtSYOHN(0).mintCOLONO, Integer), "#0") & ","     '色
+                    strWrite_Item = strWrite_Item & Format(.mudtSYOHN(0).mintCOLONO, "#0") & ","     '色
                 Else
                     strWrite_Item = strWrite_Item & ","      'カラー
                 End If
                 strWrite_Item = strWrite_Item & " " & FncCOLOR_GET() & ","     'カラー名称
                 'サイズ選択なしの場合
                 If gintSize_Select = 0 Then
-                    strWrite_Item = strWrite_Item & Format(CType(.mudtSYOHN(0).mintSIZENO, Integer), "#0") & ","     'サイズ
+                    strWrite_Item = strWrite_Item & Format(.mudtSYOHN(0).mintSIZENO, "#0") & ","     'サイズ
                 Else
                     strWrite_Item = strWrite_Item & ","      'サイズ
                 End If
